@@ -122,4 +122,17 @@ Public Class Form1Tests
         Assert.Equal("90", Find("Label1").Text)
         Assert.True(Find("PictureBox6").Visible)
     End Sub
+
+    ' Needs the list server stand-in in stubs/nginx, reached through http_proxy (tests/run).
+    <Fact>
+    Public Sub SongListShowsTheStationsListFormattedAndTuningClearsIt()
+        Choose(0)
+        Click("PictureBox8")
+        Dim list As ListBox = CType(Find("ListBox1"), ListBox)
+        Assert.Equal({"晴天的午後-林小安", "Blue Harbour-  The Paper Boats", "夜車-陳思遠"}, list.Items.Cast(Of String)())
+        Assert.Equal("歌曲名稱載入完成!!", Find("Label6").Text)
+        Assert.True(Find("PictureBox8").Enabled)
+        Choose(2)
+        Assert.Empty(list.Items)
+    End Sub
 End Class
