@@ -7,13 +7,8 @@ Public Class WindowsMediaPlayer
     Public ReadOnly controls As New PlayerControls(Me)
 
     Public Class PlayerSettings
-        Private level As Integer
-        Public Property volume() As Integer
-            Get
-                Return level
-            End Get
+        Public WriteOnly Property volume() As Integer
             Set(ByVal value As Integer)
-                level = value
                 Console.WriteLine("WMPLib: volume " & value)
             End Set
         End Property
