@@ -208,9 +208,8 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
-        ' The designer's starting status text, or the warning itself, means no channel has been
-        ' chosen and TextBox1 holds no stream URL.
-        If Label6.Text = "系統訊息" Or Label6.Text = "您尚未選擇電台" Then
+        ' TextBox1 holds no stream URL until a channel has been chosen.
+        If TextBox1.Text = "" Then
             Label6.Text = "您尚未選擇電台"
             Exit Sub
         End If
@@ -228,11 +227,13 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox6.Click
-        ' Label1 is set to "0" so that up and down after muting count from 0, not from the saved
-        ' level.
+        ' Label1 is set to "0", and the meter to 0's image, so that up and down after muting count
+        ' from 0, not from the saved level.
         ss = Val(Label1.Text)
         Player.settings.volume = 0
         Label1.Text = "0"
+        Meter(ss).Visible = False
+        PictureBox19.Visible = True
         PictureBox6.Visible = False
         PictureBox7.Visible = True
 
@@ -240,11 +241,19 @@ Public Class Form1
 
     Private Sub PictureBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox7.Click
         Player.settings.volume = ss
+        Meter(Val(Label1.Text)).Visible = False
         Label1.Text = CType(ss, String)
+        Meter(ss).Visible = True
         PictureBox6.Visible = True
         PictureBox7.Visible = False
 
     End Sub
+    ''' <summary>
+    ''' The meter image for a volume level 0, 10, ..., 100, as PictureBox2_Click lays them out.
+    ''' </summary>
+    Private Function Meter(ByVal level As Integer) As PictureBox
+        Return New PictureBox() {PictureBox19, PictureBox18, PictureBox17, PictureBox16, PictureBox15, PictureBox14, PictureBox13, PictureBox12, PictureBox9, PictureBox10, PictureBox11}(level \ 10)
+    End Function
     Private Sub PictureBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox8.Click
         ' The 24-hour, zero-padded "HH:mm:ss" form makes plain text comparison order like clock
         ' time, e.g. "09:30:00" >= "07:00:00" and "00:30:00" < "01:00:00".
@@ -306,30 +315,35 @@ Public Class Form1
                 End If
             End If
         End If
-        ' The button stays disabled until the list has loaded, so a second click cannot start
-        ' another request.
+        ' The button stays disabled until the list has loaded or failed, so a second click cannot
+        ' start another request.
         PictureBox8.Enabled = False
         Label6.Text = "歌曲名稱載入中，請稍後!!"
         ' The request and read run on the UI thread, so the form does not respond until the server
         ' answers.
-        Dim wReq As System.Net.HttpWebRequest = DirectCast(System.Net.WebRequest.Create(strURL), System.Net.HttpWebRequest)
+        Try
+            Dim wReq As System.Net.HttpWebRequest = DirectCast(System.Net.WebRequest.Create(strURL), System.Net.HttpWebRequest)
 
-        Dim wResp As System.Net.HttpWebResponse = DirectCast(wReq.GetResponse(), System.Net.HttpWebResponse)
+            Using wResp As System.Net.HttpWebResponse = DirectCast(wReq.GetResponse(), System.Net.HttpWebResponse)
 
-        Dim st As System.IO.StreamReader = New System.IO.StreamReader(wResp.GetResponseStream())
-        ListBox1.Items.Clear()
-        Dim MyText As String
-        ' Peek returns -1 at end of stream, so every line, including the last, is added.
-        While st.Peek() > -1
-            MyText = st.ReadLine()
-            ' The 22-space run must be replaced before the 17-space run; in the other order a
-            ' 22-space run would become "-  " followed by 5 leftover spaces.
-            MyText = Replace(MyText, "                      ", "-")
-            MyText = Replace(MyText, "                 ", "-  ")
-            ListBox1.Items.Add(MyText)
-        End While
-        wResp.Close()
-        Label6.Text = "歌曲名稱載入完成!!"
+                Dim st As System.IO.StreamReader = New System.IO.StreamReader(wResp.GetResponseStream())
+                ListBox1.Items.Clear()
+                Dim MyText As String
+                ' EndOfStream reads on when what has arrived is used up, so every line, including
+                ' one that arrives in a later read, is added.
+                While Not st.EndOfStream
+                    MyText = st.ReadLine()
+                    ' The 22-space run must be replaced before the 17-space run; in the other order a
+                    ' 22-space run would become "-  " followed by 5 leftover spaces.
+                    MyText = Replace(MyText, "                      ", "-")
+                    MyText = Replace(MyText, "                 ", "-  ")
+                    ListBox1.Items.Add(MyText)
+                End While
+            End Using
+            Label6.Text = "歌曲名稱載入完成!!"
+        Catch ex As Exception
+            Label6.Text = "歌曲名稱載入失敗，請稍後再試!!"
+        End Try
         PictureBox8.Enabled = True
 
     End Sub

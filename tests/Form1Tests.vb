@@ -8,6 +8,7 @@ Public Class Form1Tests
 
     Private ReadOnly output As New IO.StringWriter
     Private ReadOnly form As New TELTAVEL.Form1
+    Private ReadOnly proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
 
     Public Sub New()
         Console.SetOut(output)
@@ -16,6 +17,7 @@ Public Class Form1Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         form.Dispose()
+        Net.WebRequest.DefaultWebProxy = proxy
     End Sub
 
     Private Function Find(ByVal name As String) As Control
@@ -110,16 +112,16 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub MuteThenUnmuteRestoresTheSavedLevel()
+    Public Sub MuteCountsFromZeroAndUnmuteRestoresTheSavedLevel()
         Click("PictureBox2")
         Player()
         Click("PictureBox6")
-        Assert.Equal({"WMPLib: volume 0"}, Player())
-        Assert.Equal("0", Find("Label1").Text)
+        AssertLevel(0)
         Assert.True(Find("PictureBox7").Visible)
+        Click("PictureBox2")
+        AssertLevel(10)
         Click("PictureBox7")
-        Assert.Equal({"WMPLib: volume 90"}, Player())
-        Assert.Equal("90", Find("Label1").Text)
+        AssertLevel(90)
         Assert.True(Find("PictureBox6").Visible)
     End Sub
 
@@ -134,5 +136,40 @@ Public Class Form1Tests
         Assert.True(Find("PictureBox8").Enabled)
         Choose(2)
         Assert.Empty(list.Items)
+    End Sub
+
+    <Fact>
+    Public Sub SongListRecoversFromAFailedRequestAndReadsAListThatArrivesInParts()
+        Choose(0)
+        Serve("HTTP/1.0 404 Not Found" & vbCrLf & vbCrLf)
+        Click("PictureBox8")
+        Assert.Equal("歌曲名稱載入失敗，請稍後再試!!", Find("Label6").Text)
+        Assert.True(Find("PictureBox8").Enabled)
+        Serve("HTTP/1.0 200 OK" & vbCrLf & vbCrLf & "A" & Space(22) & "B" & vbCrLf, "C" & Space(22) & "D" & vbCrLf)
+        Click("PictureBox8")
+        Assert.Equal({"A-B", "C-D"}, CType(Find("ListBox1"), ListBox).Items.Cast(Of String)())
+    End Sub
+
+    ' Answers the form's next request, as its proxy on this machine, with these parts of a
+    ' response, written one at a time a moment apart.
+    Private Sub Serve(ByVal ParamArray parts As String())
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+        Threading.Tasks.Task.Run(
+            Sub()
+                Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient()
+                    Dim stream As Net.Sockets.NetworkStream = client.GetStream()
+                    Dim request As New IO.StreamReader(stream)
+                    Do Until request.ReadLine() = ""
+                    Loop
+                    For Each part As String In parts
+                        Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes(part)
+                        stream.Write(bytes, 0, bytes.Length)
+                        Threading.Thread.Sleep(200)
+                    Next
+                End Using
+                listener.Stop()
+            End Sub)
     End Sub
 End Class
