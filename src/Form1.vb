@@ -4,7 +4,7 @@ Public Class Form1
     ''' <summary>
     ''' Volume saved by mute and restored by unmute.
     ''' </summary>
-    Dim ss As Integer
+    Dim savedVolume As Integer
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Player = New WMPLib.WindowsMediaPlayer
         ' This must match Label1's starting "80" and the meter image PictureBox9, which the
@@ -229,10 +229,10 @@ Public Class Form1
     Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox6.Click
         ' Label1 is set to "0", and the meter to 0's image, so that up and down after muting count
         ' from 0, not from the saved level.
-        ss = Val(Label1.Text)
+        savedVolume = Val(Label1.Text)
         Player.settings.volume = 0
         Label1.Text = "0"
-        Meter(ss).Visible = False
+        Meter(savedVolume).Visible = False
         PictureBox19.Visible = True
         PictureBox6.Visible = False
         PictureBox7.Visible = True
@@ -240,10 +240,10 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox7.Click
-        Player.settings.volume = ss
+        Player.settings.volume = savedVolume
         Meter(Val(Label1.Text)).Visible = False
-        Label1.Text = CType(ss, String)
-        Meter(ss).Visible = True
+        Label1.Text = CType(savedVolume, String)
+        Meter(savedVolume).Visible = True
         PictureBox6.Visible = True
         PictureBox7.Visible = False
 
